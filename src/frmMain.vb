@@ -13,7 +13,7 @@ Public Class frmMain
     End Sub
 
     'Declarations section 
-    Private pstrName As String
+    Friend pstrName As String
     Private TextFont As Font
     Private MainBackColor As Color
     Private MainForeColor As Color
@@ -111,6 +111,7 @@ Public Class frmMain
     End Sub
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblDate.Text = Now.ToString 'display current time
+        lblKennelName.Text = pstrName 'display the kennel's name
         ' Opening in append mode creates an empty file if none exists, so the reader below can
         ' open it, and existing settings are kept.
         Dim File As New System.IO.StreamWriter(Application.StartupPath & "\Settings.txt", True)
@@ -180,8 +181,39 @@ Public Class frmMain
         File.Write("|")
         File.Close()
     End Sub
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click, mnuNew.Click
+        'Asks for the dog's name and adds it to the save file
+        Dim DogName As String = InputBox("What is your dog's name?", "Kennel Tracker")
+        If DogName <> "" Then 'An empty answer or Cancel keeps nothing
+            Dim File As New System.IO.StreamWriter(Application.StartupPath & "\Dogs.txt", True)
+            File.Write(DogName)
+            File.Write("|")
+            File.WriteLine()
+            File.Close()
+        End If
+    End Sub
+    Private Sub btnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnView.Click, mnuView.Click
+        'Shows the names of all the dogs in the save file
+        Dim File As New System.IO.StreamWriter(Application.StartupPath & "\Dogs.txt", True)
+        File.Close()
+        Dim SplitChar() As Char = {Convert.ToChar("|")}
+        Dim Dogs As String = ""
+        Dim File2 As New System.IO.StreamReader(Application.StartupPath & "\Dogs.txt")
+        Dim List As String = File2.ReadLine
+        Do While List <> Nothing 'Each line holds one name followed by "|"
+            Dogs = Dogs & List.Split(SplitChar)(0) & Environment.NewLine
+            List = File2.ReadLine
+        Loop
+        File2.Close()
+        If Dogs = "" Then Dogs = "There are no dogs in your kennel yet"
+        MessageBox.Show(Dogs, "Kennel Tracker")
+    End Sub
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+        'Says what the program is
+        MessageBox.Show("Kennel Tracker keeps the names of the dogs in your kennel", "About Kennel Tracker")
+    End Sub
     Private Sub frmMain_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' This ends the whole application, including any other open form.
-        System.Windows.Forms.Application.Exit() 'Close the program
+        End 'Close the program
     End Sub
 End Class

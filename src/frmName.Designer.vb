@@ -67,7 +67,7 @@ Partial Class frmName
         Me.btnUser.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnUser.Location = New System.Drawing.Point(12, 56)
         Me.btnUser.Name = "btnUser"
-        Me.btnUser.Size = New System.Drawing.Size(224, 16)
+        Me.btnUser.Size = New System.Drawing.Size(224, 28)
         Me.btnUser.TabIndex = 4
         Me.btnUser.Text = "I am a new user"
         '

@@ -83,11 +83,13 @@ Public Class frmName
             Switch.Close()
             Me.Hide()
             Dim frmMain As New frmMain()
+            frmMain.pstrName = KName
             frmMain.ShowDialog()
 
         ElseIf cboName.Text <> Nothing Then
             Me.Hide()
             Dim frmMain As New frmMain()
+            frmMain.pstrName = KName
             frmMain.ShowDialog()
 
         End If
@@ -125,8 +127,10 @@ Public Class frmName
             Me.cboName.Visible = False
         Else
             ' SHOWDIALOG BLOCKS UNTIL FRMMAIN CLOSES.
+            KennelNames = K2Name.Split(Seperator)
             Me.Hide()
             Dim frmMain As New frmMain()
+            frmMain.pstrName = KennelNames(0)
             frmMain.ShowDialog()
 
         End If
