@@ -11,6 +11,17 @@ Public MustInherit Class KeptFiles
         Return Path.Combine(Application.StartupPath, name)
     End Function
 
+    ' WinForms tries the display only once per process, so wait until it takes connections.
+    Shared Sub New()
+        For tries = 1 To 50
+            Using probe = Process.Start(New ProcessStartInfo("xdotool", "getdisplaygeometry") With {.UseShellExecute = False})
+                probe.WaitForExit()
+                If probe.ExitCode = 0 Then Exit Sub
+            End Using
+            Threading.Thread.Sleep(200)
+        Next
+    End Sub
+
     Public Sub New()
         Dispose()
     End Sub
