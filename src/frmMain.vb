@@ -24,7 +24,7 @@ Public Class frmMain
     End Sub
     Private Sub mnuFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFont.Click
         'Selects the font to be used throughout the program
-        fntMain.ShowDialog() 'Display selection menu
+        If fntMain.ShowDialog() <> DialogResult.OK Then Exit Sub 'Display selection menu; Cancel changes nothing
         'Check to make sure that the font selected isn't too big
         If fntMain.Font.SizeInPoints <= 11.0 Then
             'If it is small enough, apply it to every control on the form
@@ -40,7 +40,7 @@ Public Class frmMain
     End Sub
     Private Sub mnuBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBackColor.Click
         'Selects the color of the background
-        clrBackMain.ShowDialog() 'Display selection menu
+        If clrBackMain.ShowDialog() <> DialogResult.OK Then Exit Sub 'Display selection menu; Cancel changes nothing
         MainBackColor = clrBackMain.Color 'Set Maincolor variable
         Dim ctlIt As Control
         For Each ctlIt In Me.Controls 'For every control on the form
@@ -50,7 +50,7 @@ Public Class frmMain
     End Sub
     Private Sub mnuForeColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuForeColor.Click
         'Selects the text color
-        clrForeMain.ShowDialog() 'Display color selection
+        If clrForeMain.ShowDialog() <> DialogResult.OK Then Exit Sub 'Display color selection; Cancel changes nothing
         MainForeColor = clrForeMain.Color 'Set Maincolor variable
         Dim ctlIt As Control
         For Each ctlIt In Me.Controls 'For every control on the form

@@ -69,7 +69,7 @@ Partial Class frmName
         Me.btnUser.Name = "btnUser"
         Me.btnUser.Size = New System.Drawing.Size(224, 28)
         Me.btnUser.TabIndex = 4
-        Me.btnUser.Text = "I am a new user"
+        Me.btnUser.Text = "I am not a new user"
         '
         'frmName
         '

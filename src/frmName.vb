@@ -72,8 +72,8 @@ Public Class frmName
 
         'IF A NEW CLIENT NAME WAS TYPED IN THE TEXTBOX THIS IF STATEMENT 
         'GETS TRIGERED AND SAVES THE NEW CLIENT NAME TO NEW.TXT
-        If txtName.Text <> Nothing Then
-            ' ONLY A TYPED NAME IS SAVED, AND IT WINS OVER THE COMBOBOX. APPEND MODE KEEPS EARLIER
+        If txtName.Visible And txtName.Text <> Nothing Then
+            ' ONLY A NAME TYPED IN THE SHOWN TEXTBOX IS SAVED. APPEND MODE KEEPS EARLIER
             ' LINES. EACH RECORD IS THE NAME, THEN "|", THEN A LINE BREAK, E.G. "OAK RUN|".
             Dim Switch As New IO.StreamWriter(Application.StartupPath & "\New.txt", True)
             Switch.Write(txtName.Text)
@@ -142,7 +142,7 @@ Public Class frmName
     'BETWEEN THE TEXTBOX AND COMBOBOX
     Private Sub btnUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUser.Click
 
-        ' THE BUTTON TEXT IS THE MODE FLAG. IT MUST MATCH THE DESIGNER TEXT EXACTLY.
+        ' THE BUTTON TEXT IS THE MODE FLAG. THESE TEXTS AND THE DESIGNER'S MUST MATCH EXACTLY.
         If Me.btnUser.Text = "I am a new user" Then
             Me.btnUser.Text = "I am not a new user"
             Me.txtName.Visible = True

@@ -22,13 +22,15 @@ Public Class MainScreenTests
     End Sub
 
     <Fact>
-    Public Sub Font_UpTo11ptIsAppliedAndABiggerOneRefused()
+    Public Sub Font_UpTo11ptIsAppliedAndABiggerOneRefusedAndCancelKeepsIt()
         Using screen = Shown(Of frmMain)()
             screen.fntMain.Font = New Font(FontFamily.GenericSansSerif, 11)
             Answer(AddressOf screen.mnuFont.PerformClick)
             screen.fntMain.Font = New Font(FontFamily.GenericSansSerif, 12)
             Dim shown = Answer(AddressOf screen.mnuFont.PerformClick)
             Assert.Contains(shown, Function(s) s.Contains("That font is too big to be used"))
+            screen.fntMain.Font = New Font(FontFamily.GenericSansSerif, 8)
+            Assert.Single(Answer(AddressOf screen.mnuFont.PerformClick, result:=DialogResult.Cancel))
             For Each ctl As Control In screen.Controls
                 Assert.Equal(11, ctl.Font.SizeInPoints)
             Next
@@ -36,19 +38,23 @@ Public Class MainScreenTests
     End Sub
 
     <Fact>
-    Public Sub BackColor_PaintsTheScreenAndEveryControl()
+    Public Sub BackColor_PaintsTheScreenAndEveryControlAndCancelKeepsIt()
         Using screen = Shown(Of frmMain)()
             screen.clrBackMain.Color = Color.Teal
             Answer(AddressOf screen.mnuBackColor.PerformClick)
+            screen.clrBackMain.Color = Color.Black
+            Answer(AddressOf screen.mnuBackColor.PerformClick, result:=DialogResult.Cancel)
             AssertEveryControl(screen, Sub(ctl) Assert.Equal(Color.Teal.ToArgb, ctl.BackColor.ToArgb))
         End Using
     End Sub
 
     <Fact>
-    Public Sub ForeColor_PaintsTheTextOfTheScreenAndEveryControl()
+    Public Sub ForeColor_PaintsTheTextOfTheScreenAndEveryControlAndCancelKeepsIt()
         Using screen = Shown(Of frmMain)()
             screen.clrForeMain.Color = Color.Maroon
             Answer(AddressOf screen.mnuForeColor.PerformClick)
+            screen.clrForeMain.Color = Color.Black
+            Answer(AddressOf screen.mnuForeColor.PerformClick, result:=DialogResult.Cancel)
             AssertEveryControl(screen, Sub(ctl) Assert.Equal(Color.Maroon.ToArgb, ctl.ForeColor.ToArgb))
         End Using
     End Sub

@@ -26,12 +26,12 @@ Public Class NameScreenTests
     Public Sub UserButton_SwapsTheBoxesAndItsText()
         Using screen = Shown(Of frmName)()
             screen.btnUser.PerformClick()
-            Assert.Equal("I am not a new user", screen.btnUser.Text)
-            Assert.True(screen.txtName.Visible)
-            screen.btnUser.PerformClick()
             Assert.Equal("I am a new user", screen.btnUser.Text)
             Assert.True(screen.cboName.Visible)
             Assert.False(screen.txtName.Visible)
+            screen.btnUser.PerformClick()
+            Assert.Equal("I am not a new user", screen.btnUser.Text)
+            Assert.True(screen.txtName.Visible)
         End Using
     End Sub
 End Class

@@ -52,8 +52,8 @@ Public Class ProgramTests
     <Fact>
     Public Sub ExistingUser_NameInTheComboBoxIsShownNotSaved()
         Dim program = Start("")
-        Click("I am a new user")
         Click("I am not a new user")
+        Xdotool("search --sync --name ""^I am a new user$""")
         Xdotool("key shift+Tab")
         Xdotool("type --delay 20 ""Elm Yard""")
         Xdotool("key Return")
