@@ -11,17 +11,6 @@ Public MustInherit Class KeptFiles
         Return Path.Combine(Application.StartupPath, name)
     End Function
 
-    ' WinForms tries the display only once per process, so wait until it takes connections.
-    Shared Sub New()
-        For tries = 1 To 50
-            Using probe = Process.Start(New ProcessStartInfo("xdotool", "getdisplaygeometry") With {.UseShellExecute = False})
-                probe.WaitForExit()
-                If probe.ExitCode = 0 Then Exit Sub
-            End Using
-            Threading.Thread.Sleep(200)
-        Next
-    End Sub
-
     Public Sub New()
         Dispose()
     End Sub
@@ -32,7 +21,10 @@ Public MustInherit Class KeptFiles
         Return screen
     End Function
 
+    ' DoEvents sends the display the removal of the test's disposed forms, which would else stay on
+    ' screen over the programs that the next tests start.
     Public Sub Dispose() Implements IDisposable.Dispose
+        Application.DoEvents()
         For Each name In {"New.txt", "Settings.txt", "Dogs.txt"}
             File.Delete(Kept(name))
         Next
