@@ -35,8 +35,6 @@ Public Class frmName
     'PRESSING THE OK BUTTON WILL OPEN THE MAIN SCREEN...frmMain
     Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnter.Click
 
-        Dim Boolean_Temp As Boolean = True
-
 
         'IF THE USER HASN'T ENTERED A NAME IN EITHER TEXTBOXES OR COMBOBOXES
         'A MSGBOX WILL ALERT TO ENTER A NAME
@@ -62,11 +60,11 @@ Public Class frmName
         'TO BE USED IN THE PROGRAM
         Dim KName As String
 
-        If txtName.Visible = Boolean_Temp Then
-            KName = Me.txtName.Text.ToString()
+        If txtName.Visible Then
+            KName = Me.txtName.Text
         Else
-            If cboName.Visible = Boolean_Temp Then
-                KName = Me.cboName.Text.ToString()
+            If cboName.Visible Then
+                KName = Me.cboName.Text
             End If
         End If
 
