@@ -79,11 +79,11 @@ Public Class frmMain
     Private Sub mnuDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDefaults.Click
         'Resets all options to the default settings
         'First ask the user if they are positive
-        Dim Onename As System.Windows.Forms.DialogResult
-        Onename = MessageBox.Show("Are you sure you want to reset all your custimizations?", _
+        Dim Answer As System.Windows.Forms.DialogResult
+        Answer = MessageBox.Show("Are you sure you want to reset all your custimizations?", _
         "Kennel Tracker Help", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-        If Onename = DialogResult.Yes Then 'If they select yes
+        If Answer = DialogResult.Yes Then 'If they select yes
             'Set the fonts, colors and tooltips to the default 
             'which is the same as the beginning state
             TextFont = Nothing

@@ -73,12 +73,12 @@ Public Class frmName
         If txtName.Visible And txtName.Text <> Nothing Then
             ' ONLY A NAME TYPED IN THE SHOWN TEXTBOX IS SAVED. APPEND MODE KEEPS EARLIER
             ' LINES. EACH RECORD IS THE NAME, THEN "|", THEN A LINE BREAK, E.G. "OAK RUN|".
-            Dim Switch As New IO.StreamWriter(Application.StartupPath & "\New.txt", True)
-            Switch.Write(txtName.Text)
-            Switch.Write("|")
-            Switch.WriteLine()
+            Dim Writer As New IO.StreamWriter(Application.StartupPath & "\New.txt", True)
+            Writer.Write(txtName.Text)
+            Writer.Write("|")
+            Writer.WriteLine()
             ' CLOSE BEFORE SHOWING FRMMAIN SO THE LINE IS FLUSHED TO DISK.
-            Switch.Close()
+            Writer.Close()
             Me.Hide()
             Dim frmMain As New frmMain()
             frmMain.pstrName = KName
@@ -105,10 +105,10 @@ Public Class frmName
         'IF APPLICATION IS CLOSED AND RELAUNCHED THE NEW.TXT IS READ AGAIN AND
         'IF THEIR NAME HAS BEEN ENTERED IT RUNS frmMain SCREEN. IF THE KENNELNAME
         'HAS YET TO BE RECORDED THIS SCREEN IS SHOWN AGAIN.
-        Dim Switch As New IO.StreamWriter(Application.StartupPath & "\New.txt", True)
+        Dim Writer As New IO.StreamWriter(Application.StartupPath & "\New.txt", True)
         ' OPENING IN APPEND MODE CREATES AN EMPTY NEW.TXT IF IT IS MISSING, SO THE STREAMREADER
         ' BELOW DOES NOT THROW ON FIRST RUN.
-        Switch.Close()
+        Writer.Close()
 
         'THE READER NEXT USES THE NEW.TXT TO SEE IF THE CLIENT NAME EXISTS
         Dim KennelNames() As String
@@ -116,16 +116,16 @@ Public Class frmName
 
         Dim Scan As New StreamReader(Application.StartupPath & "\New.txt")
         ' ONLY THE FIRST LINE DECIDES. READLINE GIVES NOTHING WHEN THE FILE IS EMPTY.
-        Dim K2Name As String = Scan.ReadLine()
+        Dim FirstLine As String = Scan.ReadLine()
         Scan.Close()
 
         ' IN VB AN EMPTY STRING EQUALS NOTHING, SO A BLANK FIRST LINE ALSO SHOWS THE TEXTBOX.
-        If K2Name = Nothing Then
+        If FirstLine = Nothing Then
             Me.txtName.Visible = True
             Me.cboName.Visible = False
         Else
             ' SHOWDIALOG BLOCKS UNTIL FRMMAIN CLOSES.
-            KennelNames = K2Name.Split(Seperator)
+            KennelNames = FirstLine.Split(Seperator)
             Me.Hide()
             Dim frmMain As New frmMain()
             frmMain.pstrName = KennelNames(0)
